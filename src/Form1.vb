@@ -12,7 +12,7 @@ Public Class Form1
     Const CantorHeight As Integer = 5
     Private Declare Auto Function PrintWindow Lib "user32.dll" (ByVal hwnd As IntPtr, ByVal hDC As IntPtr, ByVal nFlags As UInteger) As Boolean
     Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Panel1.BorderStyle = BorderStyle.FixedSingle
+        Form0.Panel1.BorderStyle = BorderStyle.FixedSingle
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -143,6 +143,23 @@ Public Class Form1
             SerpinskijRect(New Point(TopLeft.X + 2 * size / 3, TopLeft.Y), size / 3)
             SerpinskijRect(New Point(TopLeft.X + 2 * size / 3, TopLeft.Y + size / 3), size / 3)
             SerpinskijRect(New Point(TopLeft.X + 2 * size / 3, TopLeft.Y + 2 * size / 3), size / 3)
+        End If
+    End Sub
+
+    Sub SerpinskijTriangle(ByVal Top As Point, ByVal size As Double)
+        If CheckBox1.Checked Then
+            ChangeColor()
+        End If
+        ' The triangle hangs from its apex Top and size is half its side, so its height is
+        ' size * √3. The middle quarter is never recursed into, which leaves the holes.
+        Dim h As Double = size * Math.Sqrt(3)
+        If size < NumericUpDown1.Value Then
+            g.FillPolygon(drawBrush, New Point() {Top, New Point(Top.X - size, Top.Y + h), New Point(Top.X + size, Top.Y + h)})
+            Exit Sub
+        Else
+            SerpinskijTriangle(Top, size / 2)
+            SerpinskijTriangle(New Point(Top.X - size / 2, Top.Y + h / 2), size / 2)
+            SerpinskijTriangle(New Point(Top.X + size / 2, Top.Y + h / 2), size / 2)
         End If
     End Sub
 
@@ -403,7 +420,7 @@ Public Class Form1
         drawPen = New Pen(ColorIndicator1.BackColor)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         AboutBox1.Show()
     End Sub
 

@@ -11,7 +11,7 @@ Public Class Form2
         Dim y As Double
     End Structure
     Dim g As Graphics 'Объявляем графический объект для рисования в панели.
-    Dim DrawPen As Pen 'Объявляем перо для рисования линий.
+    Dim DrawPen As Pen = Pens.Black 'Объявляем перо для рисования линий.
     Dim startPoint As Point 'Координаты стартовой точки
     Dim stack() As State ' стек состояний 
     Dim last As Integer ' индекс последнего элемента стека 
@@ -61,6 +61,8 @@ Public Class Form2
         Dim angle As Double = 0.0 'Задаем начальный угол
         g = Panel1.CreateGraphics() 'Берем Панель1 в качестве объекта для рисования
         last = 0
+        ' No code nests deeper than its length, and index 0 stays unused.
+        ReDim stack(code.Length)
         '''''''' поиск минимальных и максимальных координат
         Dim minx As Double = 0
         Dim maxx As Double = 0
@@ -180,7 +182,7 @@ Public Class Form2
         TextBox3_2.Enabled = sender.checked
     End Sub
 
-    Private Sub Form2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Form0.Panel2.BorderStyle = BorderStyle.FixedSingle
     End Sub
 
