@@ -10,9 +10,11 @@ Public Class SaveTests
     End Sub
 
     ' Presses Button2 and answers the file dialog with a new file's name, or with Cancel. Returns
-    ' the file's name and what the screen showed at the panel beforehand.
+    ' the file's name and what the screen showed at the panel beforehand. The file goes into a
+    ' folder of its own, since the dialog of Mono may still be making thumbnails of the pictures
+    ' beside it as it closes, and fails when it is gone.
     Private Shared Function Save(ByVal window As Form, ByVal panel As Panel, ByVal button As Button, ByVal dialog As SaveFileDialog, ByVal reply As String) As (File As String, Screen As Bitmap)
-        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".bmp")
+        Dim file = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName, "fractal.bmp")
         Dim screen = Shot(New Rectangle(window.PointToScreen(panel.Location), panel.Size))
         dialog.FileName = file
         Answer(Sub(box) Press(box, reply))

@@ -58,11 +58,13 @@ Module Ui
     End Function
 
     Function Count(ByVal picture As Bitmap, ByVal colour As Color) As Integer
+        Dim found = 0
         For y = 0 To picture.Height - 1
             For x = 0 To picture.Width - 1
-                If picture.GetPixel(x, y).ToArgb = colour.ToArgb Then Count += 1
+                If picture.GetPixel(x, y).ToArgb = colour.ToArgb Then found += 1
             Next
         Next
+        Return found
     End Function
 
     ' Whether the colour is at the point or a pixel beside it, as a line drawn through it may round.
