@@ -34,7 +34,6 @@ Partial Class Form0
         '
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Controls.Add(Me.Label1)
-        Me.Panel1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Panel1.Location = New System.Drawing.Point(12, 12)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(260, 80)
@@ -52,7 +51,6 @@ Partial Class Form0
         '
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel2.Controls.Add(Me.Label2)
-        Me.Panel2.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Panel2.Location = New System.Drawing.Point(12, 104)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(260, 80)
@@ -73,8 +71,6 @@ Partial Class Form0
         Me.ClientSize = New System.Drawing.Size(284, 196)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.MaximizeBox = False
         Me.Name = "Form0"
         Me.Text = "NordeVel Fractal Drawer Pro"
         Me.Panel1.ResumeLayout(False)

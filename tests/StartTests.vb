@@ -5,6 +5,7 @@ Public Class StartTests
         For Each open In Application.OpenForms.Cast(Of Form)().ToList()
             open.Hide()
         Next
+        FractalDrawer.My.Forms.Form0 = Nothing
         Dim shown As Form = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
