@@ -410,6 +410,8 @@ Public Class Form1
         ' This runs at every recursion step while CheckBox1 is checked, so each element gets a
         ' fresh opaque colour.
         Dim NewColor As Color = Color.FromArgb(255, Rnd() * 255, Rnd() * 255, Rnd() * 255)
+        drawBrush.Dispose()
+        drawPen.Dispose()
         drawBrush = New SolidBrush(NewColor)
         drawPen = New Pen(NewColor)
     End Sub
@@ -454,15 +456,17 @@ Public Class Form1
         ' whatever the screen shows there, so the panel must be visible and uncovered.
         My.Computer.Keyboard.SendKeys("{PRTSC}", True)
         Dim bmpImage As Bitmap = CType(My.Computer.Clipboard.GetImage, Bitmap)
-        Dim cropBox As New Rectangle(Panel1.Location.X + 4, Panel1.Location.Y + 29, Panel1.Width, Panel1.Height)
-        bmpImage = bmpImage.Clone(cropBox, bmpImage.PixelFormat)
+        Dim cropBox As New Rectangle(x, y, width, height)
+        Using wholeScreen As Bitmap = bmpImage
+            bmpImage = wholeScreen.Clone(cropBox, wholeScreen.PixelFormat)
+        End Using
         Return bmpImage
     End Function
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim b1 As Bitmap
         Try
-            b1 = ScreenRegion(Me.Location.X + Panel1.Location.X + 5, Me.Location.Y + Panel1.Location.Y + 28, Panel1.Width, Panel1.Height)
+            b1 = ScreenRegion(Me.PointToScreen(Panel1.Location).X, Me.PointToScreen(Panel1.Location).Y, Panel1.Width, Panel1.Height)
         Catch ex As Exception
             MsgBox("Произошла ошибка. Скорее всего область фрактала выходит за пределы экрана." & vbNewLine + "Переместите окно и повторите попытку.", MsgBoxStyle.Critical)
             Exit Sub
@@ -472,6 +476,7 @@ Public Class Form1
             ' The file is always written as BMP, whatever extension is typed.
             b1.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
+        b1.Dispose()
     End Sub
 
 

@@ -11,7 +11,7 @@ Public Class Form2
         Dim y As Double
     End Structure
     Dim g As Graphics 'Объявляем графический объект для рисования в панели.
-    Dim DrawPen As Pen = Pens.Black 'Объявляем перо для рисования линий.
+    Dim DrawPen As Pen = New Pen(Color.Black) 'Объявляем перо для рисования линий.
     Dim startPoint As Point 'Координаты стартовой точки
     Dim stack() As State ' стек состояний 
     Dim last As Integer ' индекс последнего элемента стека 
@@ -59,6 +59,7 @@ Public Class Form2
         Dim TurtleSize As Double = 20 'Создаем константу для размера шага
         Dim startP As New Point(0, 0)
         Dim angle As Double = 0.0 'Задаем начальный угол
+        If g IsNot Nothing Then g.Dispose()
         g = Panel1.CreateGraphics() 'Берем Панель1 в качестве объекта для рисования
         last = 0
         ' No code nests deeper than its length, and index 0 stays unused.
@@ -200,6 +201,7 @@ Public Class Form2
     Private Sub PanelColor2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PanelColor2.Click
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PanelColor2.BackColor = ColorDialog1.Color
+            DrawPen.Dispose()
             DrawPen = New Pen(ColorDialog1.Color)
         End If
     End Sub
@@ -207,7 +209,7 @@ Public Class Form2
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim Img As Bitmap
         Try
-            Img = Me.ScreenRegion(Me.Location.X + Me.Panel1.Location.X + 5, Me.Location.Y + Me.Panel1.Location.Y + 28, Me.Panel1.Width, Me.Panel1.Height)
+            Img = Me.ScreenRegion(Me.PointToScreen(Me.Panel1.Location).X, Me.PointToScreen(Me.Panel1.Location).Y, Me.Panel1.Width, Me.Panel1.Height)
         Catch ex As Exception
             MsgBox("Произошла ошибка. Скорее всего область фрактала выходит за пределы экрана." + vbCrLf + "Переместите окно и повторите попытку.", 16)
             Exit Sub
@@ -217,6 +219,7 @@ Public Class Form2
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Img.Save(SaveFileDialog1.FileName)
         End If
+        Img.Dispose()
 
     End Sub
 
@@ -227,7 +230,9 @@ Public Class Form2
         My.Computer.Keyboard.SendKeys("{PRTSC}", True)
         Dim tempimg = My.Computer.Clipboard.GetImage()
         img = tempimg
-        img = img.Clone(New Rectangle(Panel1.Location.X + 4, Panel1.Location.Y + 29, Panel1.Width, Panel1.Height), img.PixelFormat)
+        Using tempimg
+            img = img.Clone(New Rectangle(x, y, width, height), img.PixelFormat)
+        End Using
         Return img
     End Function
 End Class

@@ -33,6 +33,11 @@ Public Class SaveTests
         End Using
     End Sub
 
+    Private Shared Sub Moved(ByVal window As Form)
+        window.Location = New Point(120, 90)
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub GeometricPictureSavesAsBmpOfThePanel()
         Dim form = Forms.Form1
@@ -47,6 +52,13 @@ Public Class SaveTests
         Assert.True(Count(saved.Screen, Color.Black) > saved.Screen.Width * saved.Screen.Height \ 3)
 
         Assert.False(File.Exists(Save(form, form.Panel1, form.Button2, form.SaveFileDialog1, "Cancel").File))
+
+        ' Away from the corner of the screen, the file still holds the panel.
+        Moved(form)
+        form.Button1.PerformClick()
+        saved = Save(form, form.Panel1, form.Button2, form.SaveFileDialog1, "Save")
+        AssertSamePixels(saved.Screen, saved.File)
+        Assert.True(Count(saved.Screen, Color.Black) > saved.Screen.Width * saved.Screen.Height \ 3)
     End Sub
 
     <Fact>
@@ -57,6 +69,12 @@ Public Class SaveTests
         form.NumericUpDown1.Value = 90
         form.Button1.PerformClick()
         Dim saved = Save(form, form.Panel1, form.Button2, form.SaveFileDialog1, "Save")
+        AssertSamePixels(saved.Screen, saved.File)
+        Assert.True(Count(saved.Screen, Color.Black) > saved.Screen.Height)
+
+        Moved(form)
+        form.Button1.PerformClick()
+        saved = Save(form, form.Panel1, form.Button2, form.SaveFileDialog1, "Save")
         AssertSamePixels(saved.Screen, saved.File)
         Assert.True(Count(saved.Screen, Color.Black) > saved.Screen.Height)
     End Sub
