@@ -18,10 +18,10 @@ Public Class Form2
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim Axiom = TextBox1.Text.ToLower ' Считываем аксиому
-        Dim coef As Decimal = NumericUpDown3.Value 'Определяем значение глубины изменения рекурсии
+        Dim depth As Decimal = NumericUpDown3.Value 'Определяем значение глубины изменения рекурсии
         ' Depth 0 skips this loop, so the axiom is drawn as typed. Each pass applies the enabled
         ' rules in order 1, 2, 3.
-        For i = 1 To coef 'Цикл, отвечающий за глубину изменения
+        For i = 1 To depth 'Цикл, отвечающий за глубину изменения
             If (CheckBox1.Checked And TextBox1_1.Text.Length > 0) Then 'Если чекбокс 1 включен и позиция правила 1 длиннее 0 символов, то применяем первое правило
                 ' Targets are matched in lower case and replacements are written in upper case, so
                 ' later rules in the same pass cannot match text an earlier rule just produced.
@@ -55,7 +55,7 @@ Public Class Form2
     ''' bounding box. The second scales the path to the panel and draws it. Unknown characters are
     ''' ignored.
     ''' </summary>
-    Public Sub DrawSystem(ByVal code As String, ByVal anstp As Double)
+    Public Sub DrawSystem(ByVal code As String, ByVal angleStep As Double)
         Dim TurtleSize As Double = 20 'Создаем константу для размера шага
         Dim startP As New Point(0, 0)
         Dim angle As Double = 0.0 'Задаем начальный угол
@@ -72,20 +72,18 @@ Public Class Form2
         For i = 0 To code.Length - 1 'пробегаемся по всем символам кода
             Select Case code(i)
                 Case "f"c, "g"c  'движение вперед
-                    Dim nextp As Point
                     ' Screen Y grows downward, so sin is subtracted to make "+" turn
                     ' counterclockwise. Point holds whole numbers, so each step of the first pass
                     ' is rounded.
-                    nextp = New Point(startP.X + TurtleSize * Math.Cos(angle), startP.Y - TurtleSize * Math.Sin(angle))
-                    startP = nextp
+                    startP = New Point(startP.X + TurtleSize * Math.Cos(angle), startP.Y - TurtleSize * Math.Sin(angle))
                     ' град в радианы = PI * угол / 180
                 Case "b"c 'движение назад
                     startP = New Point(startP.X - TurtleSize * Math.Cos(angle), startP.Y + TurtleSize * Math.Sin(angle))
                     'угол при движении назад = угол при движении вперед
                 Case "+"c 'поворот налево
-                    angle += anstp
+                    angle += angleStep
                 Case "-"c 'поворот направо
-                    angle -= anstp
+                    angle -= angleStep
                 Case "["c ' помещаем в стек текущее состояния
                     last += 1 ' увеличиваем индекс
                     ' Index 0 is never filled, so last = 0 means the stack is empty.
@@ -95,7 +93,7 @@ Public Class Form2
                     ' An unmatched "]" stops the build before anything is cleared or drawn. The
                     ' second pass has no such check because the first pass stops first.
                     If last = 0 Then  ' фатальная ошибка 
-                        Dim q = MessageBox.Show("Fatal Error", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Fatal Error", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub 'выходим 
                     End If
                     ' восстанавливаем состояние
@@ -134,10 +132,7 @@ Public Class Form2
                     Dim nextx, nexty As Double
                     nextx = minx + TurtleSize * Math.Cos(angle)
                     nexty = miny - TurtleSize * Math.Sin(angle)
-                    Dim p0, p1 As Point
-                    p0 = New Point(minx, miny)
-                    p1 = New Point(nextx, nexty)
-                    g.DrawLine(DrawPen, p0, p1)
+                    g.DrawLine(DrawPen, New Point(minx, miny), New Point(nextx, nexty))
                     minx = nextx
                     miny = nexty
                 ' In the first pass "g" counts toward the bounds like "f", but here it moves
@@ -149,9 +144,9 @@ Public Class Form2
                     minx -= TurtleSize * Math.Cos(angle)
                     miny += TurtleSize * Math.Sin(angle)
                 Case "+"c ' поворот налево
-                    angle += anstp
+                    angle += angleStep
                 Case "-"c ' поворот направо
-                    angle -= anstp
+                    angle -= angleStep
                 Case "["c ' запоминаем координаты в стеке
                     last += 1
                     ' Positions are stored as Double here, so a branch returns to the unrounded
@@ -211,7 +206,7 @@ Public Class Form2
         Try
             Img = Me.ScreenRegion(Me.PointToScreen(Me.Panel1.Location).X, Me.PointToScreen(Me.Panel1.Location).Y, Me.Panel1.Width, Me.Panel1.Height)
         Catch ex As Exception
-            MsgBox("Произошла ошибка. Скорее всего область фрактала выходит за пределы экрана." + vbCrLf + "Переместите окно и повторите попытку.", 16)
+            MsgBox("Произошла ошибка. Скорее всего область фрактала выходит за пределы экрана." + vbCrLf + "Переместите окно и повторите попытку.", MsgBoxStyle.Critical)
             Exit Sub
         End Try
 
