@@ -42,10 +42,10 @@ Public Class Form1
                 ' The base side is the smaller of a sixth of the width and a quarter of the
                 ' height; for 746 by 569 that is 124. The square sits on the panel bottom, with p1
                 ' top-left and p3 bottom-right.
-                Dim Radicus = min(CInt(Panel1.Width / 6), CInt((Panel1.Height) / 4))
+                Dim Side = min(CInt(Panel1.Width / 6), CInt((Panel1.Height) / 4))
                 Dim p2 = Center()
-                Dim p1 = New Point(CInt(p2.X - Radicus / 2), Panel1.Height - Radicus)
-                Dim p3 = New Point(CInt(Center().X + Radicus / 2), Panel1.Height)
+                Dim p1 = New Point(CInt(p2.X - Side / 2), Panel1.Height - Side)
+                Dim p3 = New Point(CInt(Center().X + Side / 2), Panel1.Height)
                 c1 = Math.PI * (NumericUpDown2.Value / 180)
                 RectForPifagorTree(p1, p3, NumericUpDown1.Value)
             Case "Треугольник Серпинского"
@@ -55,9 +55,9 @@ Public Class Form1
                 ' Side of the equilateral triangle whose height is three quarters of the panel
                 ' height. For a 569-pixel panel the height is about 426.8 and the side about
                 ' 492.8.
-                Dim h = Panel1.Height * 0.75 * (2 / Math.Sqrt(3))
-                Dim BPoint As New Point(Panel1.Width / 2 + h / 2, Panel1.Height * 0.75)
-                Dim CPoint As New Point(Panel1.Width / 2 - h / 2, Panel1.Height * 0.75)
+                Dim Side = Panel1.Height * 0.75 * (2 / Math.Sqrt(3))
+                Dim BPoint As New Point(Panel1.Width / 2 + Side / 2, Panel1.Height * 0.75)
+                Dim CPoint As New Point(Panel1.Width / 2 - Side / 2, Panel1.Height * 0.75)
                 ' Going A, B, C clockwise on screen puts every bump outside the triangle. The
                 ' reverse order would fold them inward.
                 Coch(APoint, BPoint)
@@ -84,17 +84,17 @@ Public Class Form1
 
     Sub CantorMake(ByVal x1 As Integer, ByVal x4 As Integer)
         If CheckBox1.Checked Then ChangeColor()
-        ' Once an interval is no wider than the control value, it becomes a 5-pixel bar at
-        ' mid-height.
+        ' Once an interval is no wider than the control value, it becomes a bar CantorHeight
+        ' pixels tall at mid-height.
         If Math.Abs(x4 - x1) <= NumericUpDown1.Value Then
-            g.FillRectangle(drawBrush, x1, Panel1.Height \ 2, x4 - x1, 5)
+            g.FillRectangle(drawBrush, x1, Panel1.Height \ 2, x4 - x1, CantorHeight)
         Else
             ' The middle third is dropped. For 0 to 746 the kept pieces are 0 to 249 and 497 to
             ' 746.
-            Dim dep As Integer = x1 + (x4 - x1) / 3
-            Dim reph As Integer = x4 - (x4 - x1) / 3
-            CantorMake(x1, dep)
-            CantorMake(reph, x4)
+            Dim x2 As Integer = x1 + (x4 - x1) / 3
+            Dim x3 As Integer = x4 - (x4 - x1) / 3
+            CantorMake(x1, x2)
+            CantorMake(x3, x4)
         End If
     End Sub
 
@@ -232,17 +232,17 @@ Public Class Form1
 
     Sub RoundFractal(ByVal p As Point, ByVal radius As Double, ByVal range As Integer)
         If CheckBox1.Checked Then ChangeColor()
-        Dim copy As Integer = Int(radius)
-        g.DrawEllipse(drawPen, p.X - copy, p.Y - copy, 2 * copy, 2 * copy)
+        Dim r As Integer = Int(radius)
+        g.DrawEllipse(drawPen, p.X - r, p.Y - r, 2 * r, 2 * r)
         If range > 1 Then
             RoundFractal(p, radius / 3, range - 1)
             Dim an As Double = c1
             ' Six children of a third the radius sit two thirds out, 60 degrees apart, so each
             ' touches the outer circle, the centre child and its two neighbours. c1 rotates the
             ' first, and 60 degrees looks like 0. Depth 5 draws 2801 circles.
-            Dim argument As Double = 2 * radius / 3
+            Dim offset As Double = 2 * radius / 3
             For j = 1 To 6 Step 1
-                Dim a As New Point(CInt(p.X + argument * Math.Cos(an)), CInt(p.Y - argument * Math.Sin(an)))
+                Dim a As New Point(CInt(p.X + offset * Math.Cos(an)), CInt(p.Y - offset * Math.Sin(an)))
                 RoundFractal(a, radius / 3, range - 1)
                 an = an + Math.PI / 3
             Next
@@ -429,25 +429,21 @@ Public Class Form1
     Private Sub ColorIndicator1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorIndicator1.Click
         Dim MyColor As New ColorDialog()
         If (MyColor.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-            With ColorIndicator1
-                Dim NewColor = MyColor.Color
-                ColorIndicator1.BackColor = NewColor
-                drawBrush = New SolidBrush(NewColor)
-                drawPen = New Pen(NewColor)
-            End With
+            Dim NewColor = MyColor.Color
+            ColorIndicator1.BackColor = NewColor
+            drawBrush = New SolidBrush(NewColor)
+            drawPen = New Pen(NewColor)
         End If
     End Sub
 
     Private Sub ColorIndicator2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorIndicator2.Click
         Dim MyColor As New ColorDialog()
         If (MyColor.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-            With ColorIndicator2
-                Dim NewColor = MyColor.Color
-                ColorIndicator2.BackColor = NewColor
-                ' The new background appears at the next draw or selection change, when the panel
-                ' is cleared with it.
-                Panel1.BackColor = NewColor
-            End With
+            Dim NewColor = MyColor.Color
+            ColorIndicator2.BackColor = NewColor
+            ' The new background appears at the next draw or selection change, when the panel
+            ' is cleared with it.
+            Panel1.BackColor = NewColor
         End If
     End Sub
 
